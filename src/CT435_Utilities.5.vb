@@ -140,7 +140,7 @@ Partial Public Class CT435_Utilities
     Private Sub numSetpointOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numSetpointOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(24, SingleValuetoModbusByteArray(CSng(numSetpointOutput1.Value), numberType.Temperature, units))
+        Write_4_bytes_toConfigArray(24, SingleValuetoModbusByteArray(CSng(numSetpointOutput1.Value), numberType.Temperature, units))
 
     End Sub
 
@@ -148,14 +148,14 @@ Partial Public Class CT435_Utilities
         btnWriteConfig.ForeColor = Color.Red
         ' Hysteresis is a band width, so it is passed as DeltaTemperature, while setpoints use
         ' Temperature. Both are converted with the current units.
-        WritetoConfigArray(28, SingleValuetoModbusByteArray(CSng(numHysteresisOutput1.Value), numberType.DeltaTemperature, units))
+        Write_4_bytes_toConfigArray(28, SingleValuetoModbusByteArray(CSng(numHysteresisOutput1.Value), numberType.DeltaTemperature, units))
     End Sub
 
     Private Sub numMinDutyCycleOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numMinDutyCycleOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
         ' Duty cycle is stored in tenths as an unsigned integer, so 45.5 becomes 455. CUInt rounds
         ' to the nearest whole number, with ties going to even.
-        Dim tempArray() As Byte = IntegerToArray(CUInt(numMinDutyCycleOutput1.Value * 10))
+        Dim tempArray() As Byte = Unsigned32_to_ByteArray(CUInt(numMinDutyCycleOutput1.Value * 10))
         For index = 0 To 3
             configArray(index + 80) = tempArray(index)
         Next
@@ -170,7 +170,7 @@ Partial Public Class CT435_Utilities
     Private Sub numMaxDutyCycleOutput1_ValueChanged(sender As Object, e As System.EventArgs) Handles numMaxDutyCycleOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        Dim tempArray() As Byte = IntegerToArray(CUInt(numMaxDutyCycleOutput1.Value * 10))
+        Dim tempArray() As Byte = Unsigned32_to_ByteArray(CUInt(numMaxDutyCycleOutput1.Value * 10))
         For index = 0 To 3
             configArray(index + 84) = tempArray(index)
         Next
@@ -321,20 +321,20 @@ Partial Public Class CT435_Utilities
     Private Sub numSetpoinOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numSetpointOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(100, SingleValuetoModbusByteArray(CSng(numSetpointOutput2.Value), numberType.Temperature, units))
+        Write_4_bytes_toConfigArray(100, SingleValuetoModbusByteArray(CSng(numSetpointOutput2.Value), numberType.Temperature, units))
     End Sub
 
     Private Sub numHysteresisOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numHysteresisOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(104, SingleValuetoModbusByteArray(CSng(numHysteresisOutput2.Value), numberType.DeltaTemperature, units))
+        Write_4_bytes_toConfigArray(104, SingleValuetoModbusByteArray(CSng(numHysteresisOutput2.Value), numberType.DeltaTemperature, units))
     End Sub
 
     Private Sub numMinDutyCycleOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numMinDutyCycleOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
         ' Stored in tenths, so 45.5 becomes 455.
-        Dim tempArray() As Byte = IntegerToArray(CUInt(numMinDutyCycleOutput2.Value * 10))
+        Dim tempArray() As Byte = Unsigned32_to_ByteArray(CUInt(numMinDutyCycleOutput2.Value * 10))
         For index = 0 To 3
             configArray(index + 156) = tempArray(index)
         Next
@@ -346,7 +346,7 @@ Partial Public Class CT435_Utilities
 
     Private Sub numMaxDutyCycleOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numMaxDutyCycleOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
-        Dim tempArray() As Byte = IntegerToArray(CUInt(numMaxDutyCycleOutput2.Value * 10))
+        Dim tempArray() As Byte = Unsigned32_to_ByteArray(CUInt(numMaxDutyCycleOutput2.Value * 10))
         For index = 0 To 3
             configArray(index + 160) = tempArray(index)
         Next
@@ -357,19 +357,19 @@ Partial Public Class CT435_Utilities
     Private Sub numKpOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numKpOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(36, SingleValuetoModbusByteArray(CSng(numKpOutput1.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(36, SingleValuetoModbusByteArray(CSng(numKpOutput1.Value), numberType.Number, units))
     End Sub
 
     Private Sub numKiOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numKiOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(40, SingleValuetoModbusByteArray(CSng(numKiOutput1.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(40, SingleValuetoModbusByteArray(CSng(numKiOutput1.Value), numberType.Number, units))
     End Sub
 
     Private Sub numKdOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numKdOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(44, SingleValuetoModbusByteArray(CSng(numKdOutput1.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(44, SingleValuetoModbusByteArray(CSng(numKdOutput1.Value), numberType.Number, units))
     End Sub
 
     Private Sub numSampleTimeOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numSampleTimeOutput1.ValueChanged
@@ -377,7 +377,7 @@ Partial Public Class CT435_Utilities
 
         ' Sample time is stored unscaled, unlike duty cycle. A fractional value is rounded by
         ' CUInt.
-        Dim tempArray() As Byte = IntegerToArray(CUInt(numSampleTimeOutput1.Value))
+        Dim tempArray() As Byte = Unsigned32_to_ByteArray(CUInt(numSampleTimeOutput1.Value))
         For index = 0 To 3
             configArray(index + 88) = tempArray(index)
         Next
@@ -387,25 +387,25 @@ Partial Public Class CT435_Utilities
     Private Sub numKpOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numKpOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(112, SingleValuetoModbusByteArray(CSng(numKpOutput2.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(112, SingleValuetoModbusByteArray(CSng(numKpOutput2.Value), numberType.Number, units))
     End Sub
 
     Private Sub numKiOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numKiOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(116, SingleValuetoModbusByteArray(CSng(numKiOutput2.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(116, SingleValuetoModbusByteArray(CSng(numKiOutput2.Value), numberType.Number, units))
     End Sub
 
     Private Sub numKdOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numKdOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(120, SingleValuetoModbusByteArray(CSng(numKdOutput2.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(120, SingleValuetoModbusByteArray(CSng(numKdOutput2.Value), numberType.Number, units))
     End Sub
 
     Private Sub numSampleTimeOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numSampleTimeOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        Dim tempArray() As Byte = IntegerToArray(CUInt(numSampleTimeOutput2.Value))
+        Dim tempArray() As Byte = Unsigned32_to_ByteArray(CUInt(numSampleTimeOutput2.Value))
         For index = 0 To 3
             configArray(index + 164) = tempArray(index)
         Next
@@ -594,7 +594,7 @@ Partial Public Class CT435_Utilities
     Private Sub numAutotuneBandOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numAutotuneBandOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(68, SingleValuetoModbusByteArray(CSng(numAutotuneBandOutput1.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(68, SingleValuetoModbusByteArray(CSng(numAutotuneBandOutput1.Value), numberType.Number, units))
     End Sub
 
     Private Sub numAutotuneOutputStepOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numAutotuneOutputStepOutput1.ValueChanged
@@ -602,32 +602,32 @@ Partial Public Class CT435_Utilities
 
         ' The step is multiplied by 10 before conversion, unlike the band and the intended
         ' setpoint, so 2.5 is sent as 25.
-        WritetoConfigArray(76, SingleValuetoModbusByteArray(CSng(numAutotuneOutputStepOutput1.Value * 10), numberType.Number, units))
+        Write_4_bytes_toConfigArray(76, SingleValuetoModbusByteArray(CSng(numAutotuneOutputStepOutput1.Value * 10), numberType.Number, units))
     End Sub
 
     Private Sub numAutotuneSetpointOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numIntendedSetpointOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(72, SingleValuetoModbusByteArray(CSng(numIntendedSetpointOutput1.Value), numberType.Temperature, units))
+        Write_4_bytes_toConfigArray(72, SingleValuetoModbusByteArray(CSng(numIntendedSetpointOutput1.Value), numberType.Temperature, units))
     End Sub
 
     Private Sub numAutotuneBandOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numAutotuneBandOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(144, SingleValuetoModbusByteArray(CSng(numAutotuneBandOutput2.Value), numberType.Number, units))
+        Write_4_bytes_toConfigArray(144, SingleValuetoModbusByteArray(CSng(numAutotuneBandOutput2.Value), numberType.Number, units))
     End Sub
 
     Private Sub numAutotuneOutputStepOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numAutotuneOutputStepOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
         ' Multiplied by 10 as for output 1, so 2.5 is sent as 25.
-        WritetoConfigArray(152, SingleValuetoModbusByteArray(CSng(numAutotuneOutputStepOutput2.Value * 10), numberType.Number, units))
+        Write_4_bytes_toConfigArray(152, SingleValuetoModbusByteArray(CSng(numAutotuneOutputStepOutput2.Value * 10), numberType.Number, units))
     End Sub
 
     Private Sub numAutotuneSetpointOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numIntendedSetpointOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
-        WritetoConfigArray(148, SingleValuetoModbusByteArray(CSng(numIntendedSetpointOutput2.Value), numberType.Temperature, units))
+        Write_4_bytes_toConfigArray(148, SingleValuetoModbusByteArray(CSng(numIntendedSetpointOutput2.Value), numberType.Temperature, units))
     End Sub
 
 End Class

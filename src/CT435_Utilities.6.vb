@@ -148,7 +148,7 @@ Partial Public Class CT435_Utilities
             'Add Time information and increment the time variables
             outstr = ""
             ' The date is always written as month/day/year, whatever the system culture.
-            outstr = outstr & Month(Now).ToString & "/" & Day(Now).ToString & "/" & Year(Now).ToString & ","
+            outstr = outstr & Month(Now).ToString & "/" & DateAndTime.Day(Now).ToString & "/" & Year(Now).ToString & ","
             ' The time uses a 12-hour clock with an AM/PM marker.
             outstr = outstr & CType(Now(), Date).ToString("hh:mm:ss.fff tt") & ","
 

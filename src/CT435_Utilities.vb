@@ -84,6 +84,13 @@ Partial Public Class CT435_Utilities
 #End Region
 
 #Region "Form Wide Variables"
+    ' The units the pages show, following the device's temperature scale (byte 168).
+    Friend units As tempUnits = tempUnits.C
+    ' The last readings: temperatures in units, duty cycles in percent.
+    Friend Ch1Temp As Single
+    Friend Ch2Temp As Single
+    Friend Ch1DutyCycle As Single
+    Friend Ch2DutyCycle As Single
 #End Region
 
 #Region "Data Logging Variables"

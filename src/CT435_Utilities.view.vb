@@ -123,7 +123,7 @@ Partial Public Class CT435_Utilities
 
                 If port.IsOpen = False Then
 
-                    If General_ModBus_Functions_isValidDevice(deviceCommunicationType.RS232, device.Lannelor, Nothing, Nothing, ConnectedModbusAddress) Then
+                    If General_ModBus_Functions_isValidDevice(deviceCommunicationType.USB_Communication, device.CT435, Nothing, Nothing, ConnectedModbusAddress) Then
                         validCT435onPortArrayList.Add(port.PortName)
                         port.Open()
                         port.Close()
@@ -315,10 +315,11 @@ Partial Public Class CT435_Utilities
 
             FullCOMName = m("Name").ToString()
             port.PortName = Mid(FullCOMName, InStr(FullCOMName, "COM"), InStrRev(FullCOMName, ")") - InStr(FullCOMName, "COM"))
+            portArrayList.Add(port.PortName)
 
 
             If port.IsOpen = False Then
-                If General_ModBus_Functions_isValidDevice(deviceCommunicationType.RS232, device.Lannelor, Nothing, Nothing, ConnectedModbusAddress) Then
+                If General_ModBus_Functions_isValidDevice(deviceCommunicationType.USB_Communication, device.CT435, Nothing, Nothing, ConnectedModbusAddress) Then
                     validCT435onPortArrayList.Add(port.PortName)
                     Threading.Thread.Sleep(50)
                 End If
@@ -341,7 +342,7 @@ Partial Public Class CT435_Utilities
                     ' on each try.
                     Me.Refresh()
                     ConnectedModbusAddress = i
-                    If General_ModBus_Functions_isValidDevice(deviceCommunicationType.RS232, device.Lannelor, Nothing, Nothing, ConnectedModbusAddress) Then
+                    If General_ModBus_Functions_isValidDevice(deviceCommunicationType.USB_Communication, device.CT435, Nothing, Nothing, ConnectedModbusAddress) Then
 
                         validCT435onPortArrayList.Add(portArrayList(0))
                         ' When the value differs, this raises numConnectedModbus_ValueChanged,
@@ -655,14 +656,14 @@ Partial Public Class CT435_Utilities
 
         ' Offsets are encoded in the units held in units at this moment. Offset 1 starts at index
         ' 4, offset 2 at 12.
-        WritetoConfigArray(4, SingleValuetoModbusByteArray(numOffset1.Value, numberType.DeltaTemperature, units))
+        Write_4_bytes_toConfigArray(4, SingleValuetoModbusByteArray(numOffset1.Value, numberType.DeltaTemperature, units))
 
     End Sub
 
 
     Private Sub numOffset2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numOffset2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
-        WritetoConfigArray(12, SingleValuetoModbusByteArray(numOffset2.Value, numberType.DeltaTemperature, units))
+        Write_4_bytes_toConfigArray(12, SingleValuetoModbusByteArray(numOffset2.Value, numberType.DeltaTemperature, units))
     End Sub
 
     Private Sub numConnectedModbus_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numModbusAddress.ValueChanged

@@ -14,6 +14,12 @@ Module General_Modbus_Functions
         CT298 = &H100012A
     End Enum
 
+    Public port As New SerialPort
+    Public portArrayList As New ArrayList
+    Public validCT435onPortArrayList As New ArrayList
+    ' The Modbus address every request goes to.
+    Public ConnectedModbusAddress As Int32 = 1
+
     ''' <summary>
     ''' Opens the port in the chosen mode, reads the device ID and reports whether it equals
     ''' desiredDevice. Any exception returns False.

@@ -31,7 +31,7 @@ Public Class clsConfigArray
         Get
             Select Case datatype
                 Case 0
-                    Return CType(ArrayToInteger(index, configArray), Single)
+                    Return CType(arrayToUnsigned32(configArray, index), Single)
                 Case 1
 
             End Select
@@ -43,7 +43,7 @@ Public Class clsConfigArray
 
             Select Case datatype
                 Case 0
-                    byteArray = IntegerToArray(Value)
+                    byteArray = Unsigned32_to_ByteArray(Value)
                     ' Four bytes are always overwritten, from index through index + 3.
                     For i = 0 To 3
                         configArray(i + index) = byteArray(i)
