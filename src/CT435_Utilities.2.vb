@@ -132,6 +132,8 @@ Partial Public Class CT435_Utilities
         port.Read(reply, 0, 8)
         ' The device answers at the address in byte 172 from now on.
         ConnectedModbusAddress = configArray(172)
+        ' A new temperature scale shows once the configuration is read back.
+        If configArray(168) <> units Then ReadConfiguration()
     End Sub
 
     ''' <summary>

@@ -98,7 +98,7 @@ Module CT435
                     Return
                 ElseIf start + count <= 98 Then
                     Array.Copy(data, 0, config, start * 2, data.Length)
-                    Console.WriteLine("address {0}: wrote configuration registers {1} to {2}", address, start, start + count - 1)
+                    Console.WriteLine("address {0}: wrote configuration registers {1} to {2}: {3}", address, start, start + count - 1, BitConverter.ToString(data))
                     Configured()
                 Else
                     Return
