@@ -56,19 +56,19 @@ Friend Module Ui
         Loop
     End Sub
 
-    ' Runs action, answering each message box or file dialog it opens with answer; returns the
-    ' message box texts.
-    Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
+    ' Runs action, clicking the button of each message box it opens whose result is answer, and
+    ' the Open or Save button of fileDialog when that opens; returns the message box texts.
+    Function Answering(ByVal answer As DialogResult, ByVal action As Action, Optional ByVal fileDialog As FileDialog = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       Dim typeName As String = open.GetType().Name
-                                       If typeName = "MessageBoxForm" Then
-                                           texts.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open)))
-                                           open.DialogResult = answer
-                                       ElseIf typeName = "DialogForm" Then
-                                           open.DialogResult = answer
+                                       If open.GetType().Name = "MessageBoxForm" Then
+                                           texts.Add(CStr(open.GetType().GetField("msgbox_text", flags).GetValue(open)))
+                                           CType(open.GetType().GetField("buttons", flags).GetValue(open), Button()).First(Function(b) b IsNot Nothing AndAlso b.Text = answer.ToString()).PerformClick()
+                                       ElseIf open.GetType().Name = "DialogForm" AndAlso fileDialog IsNot Nothing Then
+                                           CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(fileDialog), Button).PerformClick()
                                        End If
                                    Next
                                End Sub

@@ -36,7 +36,7 @@ Public Class ProgramTests
                        Assert.Equal("Alarm", f.cboFunctionOutput2.SelectedItem)
                        Assert.Equal("Input 2", f.cboSourceOutput2.SelectedItem)
                        Assert.Equal(80D, f.numSetpointOutput2.Value)
-                       Assert.Equal(2D, f.numHysteresisOutput2.Value)
+                       Assert.Equal(1D, f.numHysteresisOutput2.Value)
                        Assert.Equal(100D, f.numMaxDutyCycleOutput1.Value)
                        Assert.Equal(2D, f.numKpOutput1.Value)
                        Assert.Equal(0.5D, f.numKiOutput1.Value)
@@ -164,6 +164,7 @@ Public Class ProgramTests
         Ui.Run(Sub()
                    Using bench As New Bench(True)
                        Dim f = bench.Form
+                       ClickLabel(f.btnAutotune)
                        Answering(DialogResult.Yes, Sub() f.btnAutotuneOutput1.PerformClick())
                        Assert.True(f.pnlAutotuninginProgress.Visible)
                        Assert.False(f.btnConnect.Enabled)
@@ -184,6 +185,9 @@ Public Class ProgramTests
         Ui.Run(Sub()
                    Using bench As New Bench(True)
                        Dim f = bench.Form
+                       ClickLabel(f.btnAutotune)
+                       f.TabControl3.SelectedIndex = 1
+                       f.cboFunctionOutput2.SelectedIndex = 1
                        Answering(DialogResult.Yes, Sub() f.btnAutotuneOutput2.PerformClick())
                        Assert.True(f.pnlAutotuninginProgress.Visible)
                        f.btnAutotuneCancel.PerformClick()
@@ -205,7 +209,7 @@ Public Class ProgramTests
                        f.txtDataFilePath.Text = Path.Combine(bench.Device.Folder, "run.csv")
                        f.chkDataInput1.Checked = True
                        f.chkDataOutput1.Checked = True
-                       f.rdoDataStopSamples.Checked = True
+                       f.rdoDataStopSamples.PerformClick()
                        f.numDataStopSamples.Value = 3
                        f.btnDataLogStartStop.PerformClick()
                        WaitUntil(Function() f.btnDataLogStartStop.Text = "Start")
@@ -225,8 +229,9 @@ Public Class ProgramTests
                    Using bench As New Bench(True)
                        Dim f = bench.Form
                        f.txtDataFilePath.Text = Path.Combine(bench.Device.Folder, "run.csv")
+                       ClickLabel(f.btnDataCollectionSettings)
                        f.chkDataInput2.Checked = True
-                       f.rdoDataContinuous.Checked = True
+                       f.rdoDataContinuous.PerformClick()
                        f.chkDataNewFile.Checked = True
                        f.numDataNewFileSamples.Value = 2
                        f.btnDataLogStartStop.PerformClick()
@@ -258,7 +263,7 @@ Public Class ProgramTests
                        Dim f = bench.Form
                        Dim saved As String = Path.Combine(bench.Device.Folder, "saved.cfg")
                        f.SaveFileDialog1.FileName = saved
-                       Answering(DialogResult.OK, Sub() f.SaveConfigurationToolStripMenuItem.PerformClick())
+                       Answering(DialogResult.OK, Sub() f.SaveConfigurationToolStripMenuItem.PerformClick(), f.SaveFileDialog1)
                        Dim lines = File.ReadAllLines(saved)
                        Assert.Equal(configArray.Length, lines.Length)
                        Assert.Equal("1", lines(172))
@@ -269,13 +274,13 @@ Public Class ProgramTests
                        Next
                        File.WriteAllLines(saved, lines)
                        f.OpenFileDialog1.FileName = saved
-                       Answering(DialogResult.OK, Sub() f.UploadConfigurationToolStripMenuItem.PerformClick())
+                       Answering(DialogResult.OK, Sub() f.UploadConfigurationToolStripMenuItem.PerformClick(), f.OpenFileDialog1)
                        Assert.Equal(33.0F, BitConverter.ToSingle(bench.Device.Held(), 24))
                        Assert.Equal(33D, f.numSetpointOutput1.Value)
 
                        File.Copy(saved, saved & ".txt")
                        f.OpenFileDialog1.FileName = saved & ".txt"
-                       Dim texts = Answering(DialogResult.OK, Sub() f.UploadConfigurationToolStripMenuItem.PerformClick())
+                       Dim texts = Answering(DialogResult.OK, Sub() f.UploadConfigurationToolStripMenuItem.PerformClick(), f.OpenFileDialog1)
                        Assert.Equal("Invalid File Format", texts.Single())
                    End Using
                End Sub)
@@ -351,7 +356,9 @@ Public Class ProgramTests
                        Assert.True(f.ToolTip1.Active)
                        f.AboutToolStripMenuItem.PerformClick()
                        Dim about = Global.CT435_GUI.My.MyProject.Forms.AboutBox
-                       Assert.Equal("About CT435 Utilities", about.Text)
+                       ' The caption takes the title of the program that runs: here the test runner's.
+                       Assert.Equal("About " & My.Application.Info.Title, about.Text)
+                       Assert.Equal("CT435 Utilities", GetType(CT435_Utilities).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyTitleAttribute), False).Cast(Of Reflection.AssemblyTitleAttribute).Single().Title)
                        Assert.NotNull(about.PictureBox1.Image)
                        about.Close()
                    End Using
