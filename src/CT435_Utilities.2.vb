@@ -40,30 +40,46 @@ Partial Public Class CT435_Utilities
     End Function
 
     ''' <summary>
+    ''' Sends one request to ConnectedModbusAddress: function, start register and register count,
+    ''' then the byte count and data where there are any. It waits as the module's functions do and
+    ''' reads a reply of replyLength bytes.
+    ''' </summary>
+    Private Function Transact(ByVal functionCode As Byte, ByVal start As Integer, ByVal count As Integer, ByVal data() As Byte, ByVal replyLength As Integer) As Byte()
+        Dim writeArray(If(data Is Nothing, 7, 8 + data.Length)) As Byte
+        Dim reply(replyLength - 1) As Byte
+        Dim CRCValue As Integer
+
+        writeArray(0) = ConnectedModbusAddress 'Modbus Address
+        writeArray(1) = functionCode 'Function Code
+        writeArray(2) = MSB(start) 'Start Address
+        writeArray(3) = LSB(start) 'Start Address
+        writeArray(4) = MSB(count) 'Number of Registers
+        writeArray(5) = LSB(count)
+        If data IsNot Nothing Then
+            writeArray(6) = data.Length 'Byte Count
+            data.CopyTo(writeArray, 7)
+        End If
+        CRCValue = CRC(writeArray, writeArray.Length - 2) 'CRC Calculation
+        writeArray(writeArray.Length - 2) = LSB(CRCValue)
+        writeArray(writeArray.Length - 1) = MSB(CRCValue)
+
+        port.DiscardInBuffer()
+        port.DiscardOutBuffer()
+        port.Write(writeArray, 0, writeArray.Length)
+        Threading.Thread.Sleep(Int(210000 * port.BaudRate ^ (-0.73)))
+        port.Read(reply, 0, replyLength)
+        Return reply
+    End Function
+
+    ''' <summary>
     ''' Reads holding registers 0 to 97 into configArray and sets every page from them. Each
     ''' control's handler rewrites its slot as its value lands, so values come from the reply.
     ''' </summary>
     Friend Sub ReadConfiguration()
-        Dim writeArray(7) As Byte
-        Dim reply(200) As Byte
+        Dim reply() As Byte = Transact(&H3, 0, 98, Nothing, 201)
         Dim cfg(195) As Byte
-        Dim CRCValue As Integer
         Dim o As Integer
 
-        port.DiscardInBuffer()
-        port.DiscardOutBuffer()
-        writeArray(0) = ConnectedModbusAddress 'Modbus Address
-        writeArray(1) = &H3 'Function Code
-        writeArray(2) = &H0 'Start Address
-        writeArray(3) = &H0 'Start Address
-        writeArray(4) = &H0 'Number of Registers
-        writeArray(5) = 98
-        CRCValue = CRC(writeArray, 6) 'CRC Calculation
-        writeArray(6) = LSB(CRCValue)
-        writeArray(7) = MSB(CRCValue)
-        port.Write(writeArray, 0, 8)
-        Threading.Thread.Sleep(Int(210000 * port.BaudRate ^ (-0.73)))
-        port.Read(reply, 0, 201)
         If Not isValidCRC(reply, 201) Then Exit Sub
 
         Array.Copy(reply, 3, cfg, 0, 196)
@@ -110,26 +126,9 @@ Partial Public Class CT435_Utilities
     ''' 8-byte echo.
     ''' </summary>
     Friend Sub WriteConfiguration()
-        Dim writeArray(204) As Byte
-        Dim reply(7) As Byte
-        Dim CRCValue As Integer
-
-        port.DiscardInBuffer()
-        port.DiscardOutBuffer()
-        writeArray(0) = ConnectedModbusAddress 'Modbus Address
-        writeArray(1) = &H10 'Function Code
-        writeArray(2) = &H0 'Start Address
-        writeArray(3) = &H0 'Start Address
-        writeArray(4) = &H0 'Number of Registers
-        writeArray(5) = 98
-        writeArray(6) = 196 'Byte Count
-        Array.Copy(configArray, 0, writeArray, 7, 196)
-        CRCValue = CRC(writeArray, 203) 'CRC Calculation
-        writeArray(203) = LSB(CRCValue)
-        writeArray(204) = MSB(CRCValue)
-        port.Write(writeArray, 0, 205)
-        Threading.Thread.Sleep(Int(210000 * port.BaudRate ^ (-0.73)))
-        port.Read(reply, 0, 8)
+        Dim data(195) As Byte
+        Array.Copy(configArray, data, 196)
+        Transact(&H10, 0, 98, data, 8)
         ' The device answers at the address in byte 172 from now on.
         ConnectedModbusAddress = configArray(172)
         ' A new temperature scale shows once the configuration is read back.
@@ -141,25 +140,9 @@ Partial Public Class CT435_Utilities
     ''' A reply that times out or fails its CRC counts one I/O error and keeps the last readings.
     ''' </summary>
     Friend Sub ReadInputs()
-        Dim writeArray(7) As Byte
-        Dim reply(24) As Byte
-        Dim CRCValue As Integer
-
-        writeArray(0) = ConnectedModbusAddress 'Modbus Address
-        writeArray(1) = &H4 'Function Code
-        writeArray(2) = &H0 'Start Address
-        writeArray(3) = &H6 'Start Address
-        writeArray(4) = &H0 'Number of Registers
-        writeArray(5) = &HA
-        CRCValue = CRC(writeArray, 6) 'CRC Calculation
-        writeArray(6) = LSB(CRCValue)
-        writeArray(7) = MSB(CRCValue)
+        Dim reply() As Byte
         Try
-            port.DiscardInBuffer()
-            port.DiscardOutBuffer()
-            port.Write(writeArray, 0, 8)
-            Threading.Thread.Sleep(Int(210000 * port.BaudRate ^ (-0.73)))
-            port.Read(reply, 0, 25)
+            reply = Transact(&H4, 6, 10, Nothing, 25)
             If Not isValidCRC(reply, 25) Then Throw New IO.InvalidDataException()
         Catch
             numErrors.Value += 1
