@@ -11,6 +11,7 @@ sed 's|^\(.*MonoPosixHelper.*\)$|<dllmap dll="MonoPosixHelper"><dllentry dll="li
 export MONO_CONFIG=$run/mono.config MONO_PATH=$root/stubs/SystemManagement/bin/Debug/net48 MONO_IOMAP=all
 if [ -z "$DISPLAY" ]; then
   Xvfb :87 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  trap "kill $! 2>/dev/null" EXIT
   export DISPLAY=:87
   sleep 1
 fi
