@@ -1,6 +1,6 @@
 ' Stand-in for the CT435 temperature controller. It answers Modbus RTU frames for its own address
-' on a serial device (one end of a socat pseudo-terminal pair), in the register map of
-' shared/DESIGN.md, and prints one line for each request it answers.
+' on a serial device (one end of a socat pseudo-terminal pair), and prints one
+' line for each request it answers.
 ' Usage: CT435.exe device [address] [input 1 °C] [input 2 °C] [output 1 %] [output 2 %]
 Imports System.Globalization
 Imports System.IO.Ports
