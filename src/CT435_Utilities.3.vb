@@ -1049,7 +1049,7 @@ Partial Public Class CT435_Utilities
         Me.numSampleTimeOutput2.Font = New System.Drawing.Font("Segoe UI", 9.75!)
         Me.numSampleTimeOutput2.Location = New System.Drawing.Point(200, 164)
         Me.numSampleTimeOutput2.Maximum = New Decimal(New Integer() {10000, 0, 0, 0})
-        Me.numSampleTimeOutput2.Minimum = New Decimal(New Integer() {10000, 0, 0, -2147483648})
+        Me.numSampleTimeOutput2.Minimum = New Decimal(New Integer() {40, 0, 0, 0})
         Me.numSampleTimeOutput2.Name = "numSampleTimeOutput2"
         Me.numSampleTimeOutput2.Size = New System.Drawing.Size(95, 25)
         Me.numSampleTimeOutput2.TabIndex = 83

@@ -452,7 +452,7 @@ Partial Public Class CT435_Utilities
 
             Case "PI"
                 numKpOutput1.Value = CDbl(numKuOutput1.Value) * 0.45
-                numKiOutput1.Value = CDbl(numKpOutput1.Value / numKuOutput1.Value) / 1.2
+                numKiOutput1.Value = 1.2 * CDbl(numKpOutput1.Value) / CDbl(numTuOutput1.Value)
                 numKdOutput1.Value = 0
 
                 numKiOutput1.Enabled = True
@@ -540,7 +540,7 @@ Partial Public Class CT435_Utilities
 
             Case "PI"
                 numKpOutput2.Value = CDbl(numKuOutput2.Value) * 0.45
-                numKiOutput2.Value = CDbl(numKpOutput2.Value / numKuOutput2.Value) / 1.2
+                numKiOutput2.Value = 1.2 * CDbl(numKpOutput2.Value) / CDbl(numTuOutput2.Value)
                 numKdOutput2.Value = 0
 
                 numKiOutput2.Enabled = True

@@ -20,8 +20,8 @@ Partial Public Class CT435_Utilities
                 'Create file even if one already exists with the same name.
                 btnDataLogStartStop.Text = "Stop"
                 ' Opening with a plain path overwrites any existing file of that name. If the file
-                ' is locked or the path is bad, the Catch below undoes the lockouts and resets the
-                ' button to "Start".
+                ' is locked or the path is bad, the Catch below closes the file, undoes the lockouts
+                ' and resets the button to "Start".
                 Dim outfile As New System.IO.StreamWriter(txtDataFilePath.Text)
                 ' Inputs are read before the first row so it holds current values, not stale ones.
                 ReadInputs()
@@ -54,6 +54,7 @@ Partial Public Class CT435_Utilities
                 CSVFile.WriteLine(outstr)  'Write the column headers to the file
             Catch ex As Exception
                 MsgBox("Error creating or opening file. Please make sure it is not in use by another program.", MsgBoxStyle.Critical)
+                If CSVFile IsNot Nothing Then CSVFile.Close()
                 btnDataLogStartStop.Text = "Start"
                 btnConnect.Enabled = True
                 btnWriteConfig.Enabled = True

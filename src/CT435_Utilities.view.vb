@@ -151,6 +151,7 @@ Partial Public Class CT435_Utilities
 
                     MsgBox("Error Communicating with CT435. Please reset device and restart program.")
                     Me.Close()
+                    Exit Sub
                 End Try
 
                 ReadConfiguration()
@@ -334,6 +335,8 @@ Partial Public Class CT435_Utilities
 
             Case 1
                 txtAddressAttempt.Visible = True
+                ' The scan probes the port the device answered on, not the last one listed.
+                port.PortName = validCT435onPortArrayList(0)
                 ' Modbus unicast addresses run from 1 to 247; the scan stops at the first one that
                 ' answers.
                 For i = 1 To 247
@@ -408,14 +411,15 @@ Partial Public Class CT435_Utilities
         Dim CalculatedCRC As Integer
         Dim ReceivePacket(8) As Byte
         ' Status polling is stopped so its requests cannot interleave with this frame on the
-        ' shared port.
+        ' shared port, and resumed afterwards if it was running.
+        Dim Polling As Boolean = UpdateStatusTimer.Enabled
         UpdateStatusTimer.Enabled = False
         Me.Cursor = Cursors.WaitCursor
 
 
         ' The frame is a standard Modbus function 16 request: seven header bytes, 32 data bytes,
         ' then a two-byte CRC, 41 bytes in all.
-        CalibrationPacket(0) = &H1         'ModBus Device Address Hex
+        CalibrationPacket(0) = ConnectedModbusAddress         'ModBus Device Address Hex
         CalibrationPacket(1) = &H10        'Function Code Hex Preset Multiple Registers
         CalibrationPacket(2) = &HFF     'Starting Register Address Hex High
         CalibrationPacket(3) = &HE4       'Starting Register Address Hex Low
@@ -500,6 +504,7 @@ Partial Public Class CT435_Utilities
         ' A function 16 reply echoes the address, function code, start register and register
         ' count, plus its own CRC: eight bytes.
         port.Read(ReceivePacket, 0, 8)
+        UpdateStatusTimer.Enabled = Polling
 
         Me.Cursor = Cursors.Arrow
     End Sub

@@ -35,8 +35,8 @@ Module General_Modbus_Functions
             comPort = port
         End If
 
-        If (port.IsOpen) Then
-            port.Close()
+        If (comPort.IsOpen) Then
+            comPort.Close()
             Threading.Thread.Sleep(50)
         End If
 
@@ -89,7 +89,7 @@ Module General_Modbus_Functions
             comPort.DiscardOutBuffer()
 
             deviceID = General_ModBus_Functions_DetermineID(comPort, modbusAddress)
-            port.Close()
+            comPort.Close()
             ' The wait before reading shrinks as the baud rate rises, giving the reply time to
             ' arrive: Int(210000 * 4800 ^ -0.73) = 431 ms, and at 115200 baud it is 42 ms.
             Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
@@ -102,7 +102,7 @@ Module General_Modbus_Functions
 
 
         Catch
-
+            comPort.Close()
             Return False
         End Try
 
@@ -278,7 +278,7 @@ Module General_Modbus_Functions
         comPort.Read(array1, 0, 7)
 
 
-        Return (array1(6) << 0) Or (Val(array1(5)) << 16) Or (Val(array1(4)) << 8) Or (Val(array1(3)))
+        Return (Val(array1(6)) << 24) Or (Val(array1(5)) << 16) Or (Val(array1(4)) << 8) Or (Val(array1(3)))
 
     End Function
 
@@ -346,9 +346,9 @@ Module General_Modbus_Functions
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
 
 
-        port.Write(writeArray, 0, 11)
+        comPort.Write(writeArray, 0, 11)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        port.Read(array1, 0, 8)
+        comPort.Read(array1, 0, 8)
 
         Return False
     End Function
@@ -382,9 +382,9 @@ Module General_Modbus_Functions
             writeArray(9) = LSB(CRCValue)
             writeArray(10) = MSB(CRCValue)
             Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-            port.Write(writeArray, 0, 11)
+            comPort.Write(writeArray, 0, 11)
             Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-            port.Read(array1, 0, 8)
+            comPort.Read(array1, 0, 8)
 
 
 
@@ -423,12 +423,12 @@ Module General_Modbus_Functions
         writeArray(10) = MSB(CRCValue)
 
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        port.Write(writeArray, 0, 11)
+        comPort.Write(writeArray, 0, 11)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        port.Read(array1, 0, 8)
+        comPort.Read(array1, 0, 8)
 
-        ' Compares all eight reply bytes, CRC included, against a fixed expected echo.
-        If (array1(0) = modbusAddress And array1(1) = &H10 And array1(2) = &HFF And array1(3) = &HE5 And array1(4) = &H0 And array1(5) = &H1 And array1(6) = &H20 And array1(7) = &H2A) Then
+        ' Compares the echoed header against the request and checks the reply's CRC.
+        If (array1(0) = modbusAddress And array1(1) = &H10 And array1(2) = &HFF And array1(3) = &HE5 And array1(4) = &H0 And array1(5) = &H1 And isValidCRC(array1, 8)) Then
             Return False
         End If
 

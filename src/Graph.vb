@@ -174,9 +174,10 @@ Public Class Graph
         'Set up curves
         Dim c As Control
         For i = 0 To 3
-            ' The old curve loses its points so it draws nothing. LineItems(i) then points at a
+            ' The old curve loses its points and leaves the pane. LineItems(i) then points at a
             ' new curve, and only the new curve is touched by updateLineItems and NewData.
             LineItems(i).Clear()
+            myPane.CurveList.Remove(LineItems(i))
             c = Me.Controls.Find("clr" & i.ToString, True)(0)
             LineItems(i) = myPane.AddCurve(Microsoft.VisualBasic.Right(c.Name.ToString, 3), CType(PointLists(i), IPointList), c.BackColor, SymbolType.None)
             LineItems(i).IsVisible = True
@@ -205,6 +206,8 @@ Public Class Graph
     ''' <param name="Data">An array of data points</param>
     ''' <remarks></remarks>
     Public Function NewData(ByRef Data As Single())
+        ' While paused, samples are not plotted.
+        If PauseGraph Then Return (0)
         For i = 0 To 3
             ' Data(0) is the time and Data(1) to Data(4) feed curves 0 to 3, so Data needs at
             ' least five elements. A reading that exactly equals one of these values means no
@@ -314,6 +317,15 @@ Public Class Graph
     Private Sub rdoScaleUser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoScaleUser.CheckedChanged
         numScaleMax.Visible = True
         numScaleMin.Visible = True
+    End Sub
+
+    Private Sub numScale_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numScaleMin.ValueChanged, numScaleMax.ValueChanged
+        ' The entered limits apply while the user-defined scale is chosen.
+        If rdoScaleUser.Checked Then
+            myPane.YAxis.Scale.Min = numScaleMin.Value
+            myPane.YAxis.Scale.Max = numScaleMax.Value
+            zg1.Invalidate()
+        End If
     End Sub
 #End Region
 

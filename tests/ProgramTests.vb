@@ -94,6 +94,8 @@ Public Class ProgramTests
                        f.cboFunctionOutput2.SelectedIndex = 1
                        f.numKpOutput1.Value = 7.25D
                        f.numMinDutyCycleOutput2.Value = 12.5D
+                       f.numSampleTimeOutput2.Text = "0"
+                       Assert.Equal(40D, f.numSampleTimeOutput2.Value)
                        Assert.Equal(Color.Red, f.btnWriteConfig.ForeColor)
                        f.btnWriteConfig.PerformClick()
                        Dim held = bench.Device.Held()
@@ -102,6 +104,7 @@ Public Class ProgramTests
                        Assert.Equal(1, held(96))
                        Assert.Equal(7.25F, BitConverter.ToSingle(held, 36))
                        Assert.Equal(125UI, BitConverter.ToUInt32(held, 156))
+                       Assert.Equal(40UI, BitConverter.ToUInt32(held, 164))
                        Assert.Equal(Color.Black, f.btnWriteConfig.ForeColor)
                    End Using
                End Sub)
@@ -123,6 +126,14 @@ Public Class ProgramTests
                        Assert.Equal(5D, f.numKpOutput1.Value)
                        Assert.Equal(0D, f.numKdOutput1.Value)
                        Assert.False(f.numKiOutput1.Enabled)
+                       f.cboAutotuneTypeOutput1.SelectedItem = "PI"
+                       Assert.Equal(4.5D, f.numKpOutput1.Value)
+                       Assert.Equal(0.27D, f.numKiOutput1.Value)
+                       f.numKuOutput2.Value = 10
+                       f.numTuOutput2.Value = 20
+                       f.cboAutotuneTypeOutput2.SelectedItem = "PI"
+                       Assert.Equal(0.27D, f.numKiOutput2.Value)
+                       Assert.Equal(0.27F, BitConverter.ToSingle(configArray, 116))
                    End Using
                End Sub)
     End Sub
@@ -150,6 +161,8 @@ Public Class ProgramTests
     Sub DiscoverIdFindsTheDevicesAddress()
         Ui.Run(Sub()
                    Using bench As New Bench(False, "3")
+                       ' A second serial entry, listed after the device's, answers nothing.
+                       File.WriteAllText(Path.Combine(bench.Device.Folder, "COM8"), "")
                        bench.Form.numModbusAddress.Value = 3
                        bench.Form.btnScanAddress.PerformClick()
                        Assert.Equal("Address found", bench.Form.txtAddressAttempt.Text)
@@ -252,6 +265,19 @@ Public Class ProgramTests
                    Dim curves = graph.zg1.GraphPane.CurveList
                    Assert.Equal({1, 0, 1, 0}, Enumerable.Range(0, 4).Select(Function(i) curves(i).Points.Count))
                    Assert.Equal(25, curves(0).Points(0).Y)
+                   ' The designer hides the pause and scale controls; shown here to reach them.
+                   graph.boxGraphControl.Visible = True
+                   graph.btnPauseGraphing.PerformClick()
+                   graph.NewData({2.5F, 26, 10000, 50, -17968})
+                   Assert.Equal(1, curves(0).Points.Count)
+                   graph.btnPauseGraphing.PerformClick()
+                   graph.NewData({3.5F, 27, 10000, 50, -17968})
+                   Assert.Equal(2, curves(0).Points.Count)
+
+                   graph.rdoScaleUser.Checked = True
+                   graph.numScaleMin.Value = 10
+                   graph.numScaleMax.Value = 90
+                   Assert.Equal({10.0, 90.0}, {graph.myPane.YAxis.Scale.Min, graph.myPane.YAxis.Scale.Max})
                    Global.CT435_GUI.My.MyProject.Forms.Graph = Nothing
                End Sub)
     End Sub
@@ -313,7 +339,7 @@ Public Class ProgramTests
         File.WriteAllText(calFile, "1.5" & vbLf & "2" & vbLf & "3" & vbLf & "4" & vbLf & "5" & vbLf & "6" & vbLf & "7" & vbLf & "-8.25" & vbLf)
         Try
             Ui.Run(Sub()
-                       Using bench As New Bench(True)
+                       Using bench As New Bench(True, "5")
                            Dim f = bench.Form
                            f.cmdCalibrate.Visible = True
                            f.cmdCalibrate.PerformClick()
@@ -321,7 +347,7 @@ Public Class ProgramTests
                            Assert.Equal(1.5D, f.numCal100_1.Value)
                            Assert.Equal(-8.25D, f.numCal1000_4.Value)
                            f.btnBeginCalibration.PerformClick()
-                           Assert.Contains("address 1: calibration 1.5 2 3 4 5 6 7 -8.25", bench.Device.Log)
+                           Assert.Contains("address 5: calibration 1.5 2 3 4 5 6 7 -8.25", bench.Device.Log)
                        End Using
                    End Sub)
         Finally
@@ -340,6 +366,24 @@ Public Class ProgramTests
                        Assert.Contains("bootloader, no more answers", bench.Device.Log)
                        Assert.Equal("Connect to Device", f.btnConnect.Text)
                        Assert.False(port.IsOpen)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ModuleCommandsGoToThePortTheyAreGiven()
+        Ui.Run(Sub()
+                   Using standIn As New Device({})
+                       Dim own As New IO.Ports.SerialPort("COM7")
+                       own.Open()
+                       Assert.True(General_ModBus_Functions_isValidDevice(deviceCommunicationType.USB_Communication, General_Modbus_Functions.device.CT435, own))
+                       Assert.False(own.IsOpen)
+                       own.Open()
+                       writeToFlash(own)
+                       haltCommunicationsMode(own)
+                       Assert.False(enterBootloader(own))
+                       own.Close()
+                       Assert.Contains("address 1: write to flash (1)" & vbLf & "address 1: halt communications" & vbLf & "address 1: bootloader", standIn.Log)
                    End Using
                End Sub)
     End Sub
