@@ -1,5 +1,4 @@
 Partial Public Class CT435_Utilities
-    Inherits System.Windows.Forms.Form
 
 
     Private Sub btnAutotune_Click(sender As System.Object, e As System.EventArgs) Handles btnAutotune.Click

@@ -1,5 +1,4 @@
 Partial Public Class CT435_Utilities
-    Inherits System.Windows.Forms.Form
 
     ' ********************************************************************************************* '
     ' DATA COLLECTION PAGE

@@ -1,5 +1,4 @@
 Partial Class CT435_Utilities
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -1,7 +1,4 @@
 Partial Public Class CT435_Utilities
-    Inherits System.Windows.Forms.Form
-
-    'Required by the Windows Form Designer
 
     'These fonts need to be here because they are used by the routine to display errors
     'But then used again be the update tab. This feels overkill but it is what we are doing for the moment

@@ -1,11 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports System
-Imports ZedGraph
-Imports System.IO.Ports
 Partial Public Class CT435_Utilities
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Stores the output 1 function code and enables only the controls that function uses.

@@ -1,8 +1,4 @@
 Partial Public Class CT435_Utilities
-    Inherits System.Windows.Forms.Form
-
-#Region "Designer Variables"
-#End Region
 
     'Generalized Set-Up actions for the form
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

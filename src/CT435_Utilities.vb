@@ -1,4 +1,3 @@
-Imports System.Threading
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class CT435_Utilities
     Inherits System.Windows.Forms.Form
@@ -79,9 +78,6 @@ Partial Public Class CT435_Utilities
     Friend WithEvents OneMinuteTimer As System.Windows.Forms.Timer
     Friend WithEvents btnGraph As System.Windows.Forms.Button
     Friend WithEvents EvalBoardManualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-
-#Region "Page Selection Tools"
-#End Region
 
 #Region "Form Wide Variables"
     ' The units the pages show, following the device's temperature scale (byte 168).
