@@ -347,7 +347,7 @@ Partial Public Class CT435_Utilities
                     If General_ModBus_Functions_isValidDevice(deviceCommunicationType.USB_Communication, device.CT435, Nothing, Nothing, ConnectedModbusAddress) Then
 
                         validCT435onPortArrayList.Add(portArrayList(0))
-                        ' When the value differs, this raises numConnectedModbus_ValueChanged,
+                        ' When the value differs, this raises numModbusAddress_ValueChanged,
                         ' which copies the found address into configArray(172) and marks the
                         ' configuration unsaved.
                         numModbusAddress.Value = i
@@ -670,7 +670,7 @@ Partial Public Class CT435_Utilities
         Write_4_bytes_toConfigArray(12, SingleValuetoModbusByteArray(numOffset2.Value, numberType.DeltaTemperature, units))
     End Sub
 
-    Private Sub numConnectedModbus_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numModbusAddress.ValueChanged
+    Private Sub numModbusAddress_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numModbusAddress.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
         ' This handler changes only the stored address; ConnectedModbusAddress is left as it is.
         configArray(172) = numModbusAddress.Value

@@ -100,7 +100,7 @@ Partial Public Class CT435_Utilities
     ''' </summary>
     Public Function WriteDatatoCSV()
         'Read Inputs
-        Dim TempSample As Boolean = False
+        Dim SkipSample As Boolean = False
         ' Six slots are allocated. Slot 0 holds elapsed seconds and slots 1 to 4 hold the
         ' channels.
         Dim graphData(5) As Single
@@ -110,8 +110,8 @@ Partial Public Class CT435_Utilities
             ' written and the 11th tick stops logging.
             If Samples >= numDataStopSamples.Value Then
                 stopDataCollection()
-                ' Setting TempSample skips the row write, since the file has just been closed.
-                TempSample = True
+                ' Setting SkipSample skips the row write, since the file has just been closed.
+                SkipSample = True
             End If
         ElseIf rdoDataStopMinutes.Checked = True Then
             txtDataCollectionStatus.Text = "Minute: " & Minutes.ToString & " of " & numDataStopMinutes.Value.ToString
@@ -119,7 +119,7 @@ Partial Public Class CT435_Utilities
             ' resolution.
             If Minutes >= numDataStopMinutes.Value Then
                 stopDataCollection()
-                TempSample = True
+                SkipSample = True
             End If
         ElseIf chkDataNewFile.Checked = True Then
             txtDataCollectionStatus.Text = "Files: " & Files.ToString & "           Samples: " & Samples.ToString
@@ -141,7 +141,7 @@ Partial Public Class CT435_Utilities
 
         txtDataLogging_StatusPage.Text = txtDataCollectionStatus.Text
 
-        If TempSample = False Then
+        If SkipSample = False Then
             Samples = Samples + 1
             Dim outstr As String = ""
 

@@ -314,7 +314,7 @@ Partial Public Class CT435_Utilities
         End If
     End Sub
 
-    Private Sub numSetpoinOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numSetpointOutput2.ValueChanged
+    Private Sub numSetpointOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numSetpointOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
         Write_4_bytes_toConfigArray(100, SingleValuetoModbusByteArray(CSng(numSetpointOutput2.Value), numberType.Temperature, units))
@@ -601,7 +601,7 @@ Partial Public Class CT435_Utilities
         Write_4_bytes_toConfigArray(76, SingleValuetoModbusByteArray(CSng(numAutotuneOutputStepOutput1.Value * 10), numberType.Number, units))
     End Sub
 
-    Private Sub numAutotuneSetpointOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numIntendedSetpointOutput1.ValueChanged
+    Private Sub numIntendedSetpointOutput1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numIntendedSetpointOutput1.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
         Write_4_bytes_toConfigArray(72, SingleValuetoModbusByteArray(CSng(numIntendedSetpointOutput1.Value), numberType.Temperature, units))
@@ -620,7 +620,7 @@ Partial Public Class CT435_Utilities
         Write_4_bytes_toConfigArray(152, SingleValuetoModbusByteArray(CSng(numAutotuneOutputStepOutput2.Value * 10), numberType.Number, units))
     End Sub
 
-    Private Sub numAutotuneSetpointOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numIntendedSetpointOutput2.ValueChanged
+    Private Sub numIntendedSetpointOutput2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numIntendedSetpointOutput2.ValueChanged
         btnWriteConfig.ForeColor = Color.Red
 
         Write_4_bytes_toConfigArray(148, SingleValuetoModbusByteArray(CSng(numIntendedSetpointOutput2.Value), numberType.Temperature, units))

@@ -1,7 +1,7 @@
 Partial Public Class CT435_Utilities
 
     'Generalized Set-Up actions for the form
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CT435_Utilities_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 #Region "Set-Up"
 

@@ -26,8 +26,8 @@ Module General_Modbus_Functions
     ''' </summary>
     Function General_ModBus_Functions_isValidDevice(ByVal communications As deviceCommunicationType, ByVal desiredDevice As General_Modbus_Functions.device, Optional ByRef comPort As SerialPort = Nothing, Optional ByRef baudRate As Integer = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Boolean
         Dim deviceID As UInt32
-        Dim count1 As Int32
-        Dim array1(9) As Byte
+        Dim zeroCount As Int32
+        Dim zeroArray(9) As Byte
         Dim i As Int32
 
         ' Without a port argument, the module's port is used.
@@ -70,12 +70,12 @@ Module General_Modbus_Functions
 
                     ' At 10 bits per byte (start, 8 data, stop), 4800 / 10 * 1.5 = 720 zero bytes,
                     ' about 1.5 s of line time. The 2000 ms WriteTimeout covers that.
-                    count1 = comPort.BaudRate / 10 * 1.5
-                    ReDim array1(count1)
-                    For i = 0 To count1
-                        array1(i) = &H0
+                    zeroCount = comPort.BaudRate / 10 * 1.5
+                    ReDim zeroArray(zeroCount)
+                    For i = 0 To zeroCount
+                        zeroArray(i) = &H0
                     Next
-                    comPort.Write(array1, 0, count1)
+                    comPort.Write(zeroArray, 0, zeroCount)
                     Threading.Thread.Sleep(1000)
             End Select
 
@@ -112,7 +112,7 @@ Module General_Modbus_Functions
 
 
     Function General_ModBus_Functions_DetermineID(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As UInt32
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(8) As Byte
         Dim CRCValue As Integer
         Dim value As UInt32 'Return Value
@@ -140,12 +140,12 @@ Module General_Modbus_Functions
 
             comPort.Write(writeArray, 0, 8)
             Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-            comPort.Read(array1, 0, 9)
+            comPort.Read(readArray, 0, 9)
 
 
             ' Data starts at index 3, after address, function and byte count. The byte at index 6
             ' is taken as most significant.
-            value = arrayToUnsigned32(array1, 3)
+            value = arrayToUnsigned32(readArray, 3)
 
 
         Catch
@@ -183,7 +183,7 @@ Module General_Modbus_Functions
 
 
     Function readHardwareVersion(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Single
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(8) As Byte
         Dim CRCValue As Integer
 
@@ -208,18 +208,18 @@ Module General_Modbus_Functions
 
         comPort.Write(writeArray, 0, 8)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        comPort.Read(array1, 0, 7)
+        comPort.Read(readArray, 0, 7)
 
         ' The one-register reply is 7 bytes. Index 4 is the high byte and the result is divided by
         ' 1000, so &HD0 at index 3 and &H07 at index 4 give 2000, then 2.0. Read timeouts are not
         ' caught here and reach the caller.
-        Return ((Val(array1(4)) << 8) Or (Val(array1(3)))) / 1000
+        Return ((Val(readArray(4)) << 8) Or (Val(readArray(3)))) / 1000
 
     End Function
 
 
     Function readFirmwareVersion(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Single
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(8) As Byte
         Dim CRCValue As Integer
 
@@ -243,14 +243,14 @@ Module General_Modbus_Functions
 
         comPort.Write(writeArray, 0, 8)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        comPort.Read(array1, 0, 7)
+        comPort.Read(readArray, 0, 7)
 
-        Return ((Val(array1(4)) << 8) Or (Val(array1(3)))) / 1000
+        Return ((Val(readArray(4)) << 8) Or (Val(readArray(3)))) / 1000
     End Function
 
 
     Function readNumberofNVWrites(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Single
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(8) As Byte
         Dim CRCValue As Integer
 
@@ -275,15 +275,15 @@ Module General_Modbus_Functions
 
         comPort.Write(writeArray, 0, 8)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        comPort.Read(array1, 0, 7)
+        comPort.Read(readArray, 0, 7)
 
 
-        Return (Val(array1(6)) << 24) Or (Val(array1(5)) << 16) Or (Val(array1(4)) << 8) Or (Val(array1(3)))
+        Return (Val(readArray(6)) << 24) Or (Val(readArray(5)) << 16) Or (Val(readArray(4)) << 8) Or (Val(readArray(3)))
 
     End Function
 
     Function softReset(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Boolean
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(11) As Byte
         Dim CRCValue As Integer
 
@@ -314,13 +314,13 @@ Module General_Modbus_Functions
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
         ' The function 16 reply echoes address, function, start and count, then its CRC, for 8
         ' bytes.
-        comPort.Read(array1, 0, 8)
+        comPort.Read(readArray, 0, 8)
 
         Return False
     End Function
 
     Function writeToFlash(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Boolean
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(11) As Byte
         Dim CRCValue As Integer
 
@@ -348,13 +348,13 @@ Module General_Modbus_Functions
 
         comPort.Write(writeArray, 0, 11)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        comPort.Read(array1, 0, 8)
+        comPort.Read(readArray, 0, 8)
 
         Return False
     End Function
 
     Function haltCommunicationsMode(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Boolean
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(11) As Byte
         Dim CRCValue As Integer
 
@@ -384,7 +384,7 @@ Module General_Modbus_Functions
             Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
             comPort.Write(writeArray, 0, 11)
             Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-            comPort.Read(array1, 0, 8)
+            comPort.Read(readArray, 0, 8)
 
 
 
@@ -398,7 +398,7 @@ Module General_Modbus_Functions
 
 
     Function enterBootloader(Optional ByVal comPort As SerialPort = Nothing, Optional ByRef modbusAddress As Int32 = 1) As Boolean
-        Dim array1(10) As Byte
+        Dim readArray(10) As Byte
         Dim writeArray(11) As Byte
         Dim CRCValue As Integer
 
@@ -425,10 +425,10 @@ Module General_Modbus_Functions
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
         comPort.Write(writeArray, 0, 11)
         Threading.Thread.Sleep(Int(210000 * comPort.BaudRate ^ (-0.73)))
-        comPort.Read(array1, 0, 8)
+        comPort.Read(readArray, 0, 8)
 
         ' Compares the echoed header against the request and checks the reply's CRC.
-        If (array1(0) = modbusAddress And array1(1) = &H10 And array1(2) = &HFF And array1(3) = &HE5 And array1(4) = &H0 And array1(5) = &H1 And isValidCRC(array1, 8)) Then
+        If (readArray(0) = modbusAddress And readArray(1) = &H10 And readArray(2) = &HFF And readArray(3) = &HE5 And readArray(4) = &H0 And readArray(5) = &H1 And isValidCRC(readArray, 8)) Then
             Return False
         End If
 

@@ -6,7 +6,7 @@ Public Class Graph
     Dim unitsC As Boolean
     Private GraphInitialized As Boolean = False
     Private PauseGraph As Boolean = False
-    Private UnpuaseFlag As Boolean = False
+    Private UnpauseFlag As Boolean = False
     Public myPane As GraphPane
 
     ''' <summary>
@@ -289,7 +289,7 @@ Public Class Graph
     Private Sub btnPauseGraphing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPauseGraphing.Click
         If PauseGraph = True Then
             PauseGraph = False
-            UnpuaseFlag = True
+            UnpauseFlag = True
         Else
             PauseGraph = True
         End If
