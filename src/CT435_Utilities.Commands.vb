@@ -214,8 +214,7 @@ Partial Public Class CT435_Utilities
         Dim AutotuningWarning As Integer
 
         AutotuningWarning = MsgBox("Warning: Autotuning will overwrite all stored PID gains. Would you like to proceed?", MsgBoxStyle.YesNo)
-        ' 6 is MsgBoxResult.Yes.
-        If AutotuningWarning = 6 Then
+        If AutotuningWarning = MsgBoxResult.Yes Then
 
             ' Connect and the tab labels are disabled so the user cannot disconnect or leave the
             ' progress panel while tuning runs.
@@ -248,7 +247,7 @@ Partial Public Class CT435_Utilities
         Dim AutotuningWarning As Integer
 
         AutotuningWarning = MsgBox("Warning: Autotuning will overwrite all stored PID gains. Would you like to proceed?", MsgBoxStyle.YesNo)
-        If AutotuningWarning = 6 Then
+        If AutotuningWarning = MsgBoxResult.Yes Then
 
             btnConnect.Enabled = False
 

@@ -21,10 +21,9 @@ Partial Public Class CT435_Utilities
                 ' Opening with a plain path overwrites any existing file of that name. If the file
                 ' is locked or the path is bad, the Catch below closes the file, undoes the lockouts
                 ' and resets the button to "Start".
-                Dim outfile As New System.IO.StreamWriter(txtDataFilePath.Text)
+                CSVFile = New System.IO.StreamWriter(txtDataFilePath.Text)
                 ' Inputs are read before the first row so it holds current values, not stale ones.
                 ReadInputs()
-                CSVFile = outfile
                 'Write the Headers Line of the file
                 Dim outstr As String = ""
 
@@ -36,11 +35,10 @@ Partial Public Class CT435_Utilities
                     OneMinuteTimer.Enabled = True
                 End If
                 ' The interval is in milliseconds, so 1000 gives one row per second.
-                DataLogTimer.Interval = CDec(numDataSampleRate.Value)
+                DataLogTimer.Interval = numDataSampleRate.Value
 
                 outstr = "Note: Excel users may have to change the formatting on the time columns to a custom format of hh:mm:ss.000 so that they are properly displayed"
                 CSVFile.WriteLine(outstr)
-                outstr = ""
 
                 'Initialize each column header to add based on what is checked
                 outstr = "Date,"
@@ -128,8 +126,7 @@ Partial Public Class CT435_Utilities
                 ' This drops the last four characters, expected to be ".csv", and adds a counter.
                 ' For example, run.csv is followed by run-1.csv, then run-2.csv. The first file
                 ' has no suffix.
-                Dim file As New System.IO.StreamWriter(Microsoft.VisualBasic.Left(txtDataFilePath.Text, txtDataFilePath.Text.Length - 4) & "-" & Files.ToString & ".csv")
-                CSVFile = file
+                CSVFile = New System.IO.StreamWriter(Microsoft.VisualBasic.Left(txtDataFilePath.Text, txtDataFilePath.Text.Length - 4) & "-" & Files.ToString & ".csv")
                 Files = Files + 1
                 ' Samples goes back to 0 and is raised to 1 for the row written below. With a
                 ' limit of 100, every file gets 100 rows.
@@ -146,17 +143,15 @@ Partial Public Class CT435_Utilities
             Dim outstr As String = ""
 
             'Add Time information and increment the time variables
-            outstr = ""
             ' The date is always written as month/day/year, whatever the system culture.
             outstr = outstr & Month(Now).ToString & "/" & DateAndTime.Day(Now).ToString & "/" & Year(Now).ToString & ","
             ' The time uses a 12-hour clock with an AM/PM marker.
-            outstr = outstr & CType(Now(), Date).ToString("hh:mm:ss.fff tt") & ","
+            outstr = outstr & Now.ToString("hh:mm:ss.fff tt") & ","
 
             ' stopDataCollection sets the flag, so the first row of each later run restarts
             ' relative time at zero.
             If dataCollection_FirstRunThrough = False Then
-                Dim runTime As New TimeSpan
-                runTime = Now() - startTime
+                Dim runTime As TimeSpan = Now() - startTime
                 ' TimeSpan formats need escaped separators. "hh" shows only the hours part, so
                 ' whole days are left out.
                 outstr = outstr & runTime.ToString("hh\:mm\:ss\.fff") & ","
@@ -251,7 +246,7 @@ Partial Public Class CT435_Utilities
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         SaveFileDialog1.Filter = "Comma-Separated Value (*.csv*)|*.csv"
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            txtDataFilePath.Text = SaveFileDialog1.FileName.ToString
+            txtDataFilePath.Text = SaveFileDialog1.FileName
         Else
             Exit Sub
         End If

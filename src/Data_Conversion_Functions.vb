@@ -107,17 +107,13 @@ Module Data_Conversion_Functions
     End Function
 
     Function LSB(ByVal Input As Integer) As Byte
-        Dim output As Byte
-        output = Input And &HFF
-        Return output
+        Return Input And &HFF
     End Function
 
     Function MSB(ByVal Input As Integer) As Byte
-        Dim output As Byte
         ' For example, MSB(&H1234) = &H12. Bits above 15 are dropped, just as LSB drops bits above
         ' 7.
-        output = CInt(Input And &HFF00) >> 8
-        Return output
+        Return (Input And &HFF00) >> 8
     End Function
 
 
@@ -169,12 +165,8 @@ Module Data_Conversion_Functions
 
             Return value
         Catch ex As Exception
-            GoTo bail
+            Return Single.NaN
         End Try
-
-        Exit Function
-bail:
-        Return Single.NaN
 
 
     End Function
@@ -198,12 +190,7 @@ bail:
     End Function
 
     Function Byte_to_String(ByVal inputByte() As Byte) As String
-        Dim outString As String = ""
-
-        outString = BitConverter.ToString(inputByte)
-        outString = outString.Replace("-", "")
-
-        Return outString
+        Return BitConverter.ToString(inputByte).Replace("-", "")
     End Function
 
     Function Write_4_bytes_toConfigArray(ByVal startingAddress As Integer, ByVal Array() As Byte) As Integer

@@ -31,7 +31,7 @@ Module General_Modbus_Functions
         Dim i As Int32
 
         ' Without a port argument, the module's port is used.
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
 
@@ -116,7 +116,7 @@ Module General_Modbus_Functions
         Dim writeArray(8) As Byte
         Dim CRCValue As Integer
         Dim value As UInt32 'Return Value
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
         comPort.DiscardInBuffer()
@@ -188,7 +188,7 @@ Module General_Modbus_Functions
         Dim CRCValue As Integer
 
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
         comPort.DiscardInBuffer()
@@ -224,7 +224,7 @@ Module General_Modbus_Functions
         Dim CRCValue As Integer
 
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
         comPort.DiscardInBuffer()
@@ -255,7 +255,7 @@ Module General_Modbus_Functions
         Dim CRCValue As Integer
 
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
 
@@ -288,7 +288,7 @@ Module General_Modbus_Functions
         Dim CRCValue As Integer
 
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
         comPort.DiscardInBuffer()
@@ -324,7 +324,7 @@ Module General_Modbus_Functions
         Dim writeArray(11) As Byte
         Dim CRCValue As Integer
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
         comPort.DiscardInBuffer()
@@ -359,7 +359,7 @@ Module General_Modbus_Functions
         Dim CRCValue As Integer
 
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
 
@@ -403,7 +403,7 @@ Module General_Modbus_Functions
         Dim CRCValue As Integer
 
 
-        If (Object.Equals(comPort, Nothing)) Then
+        If comPort Is Nothing Then
             comPort = port
         End If
         comPort.DiscardInBuffer()

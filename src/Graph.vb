@@ -76,7 +76,7 @@ Public Class Graph
             c = Me.Controls.Find("clr" & i.ToString, True)(0)
             ' The label is the last three characters of the name, for example "clr0" gives "lr0".
             ' Labels are hidden anyway.
-            LineItems(i) = myPane.AddCurve(Microsoft.VisualBasic.Right(c.Name.ToString, 3), CType(PointLists(i), IPointList), c.BackColor, SymbolType.None)
+            LineItems(i) = myPane.AddCurve(Microsoft.VisualBasic.Right(c.Name, 3), PointLists(i), c.BackColor, SymbolType.None)
             LineItems(i).IsVisible = True
             LineItems(i).Label.IsVisible = False
             ' Indices 2 and 3 are the outputs and use the 0 to 100 % Y2 axis. Indices 0 and 1 are
@@ -179,7 +179,7 @@ Public Class Graph
             LineItems(i).Clear()
             myPane.CurveList.Remove(LineItems(i))
             c = Me.Controls.Find("clr" & i.ToString, True)(0)
-            LineItems(i) = myPane.AddCurve(Microsoft.VisualBasic.Right(c.Name.ToString, 3), CType(PointLists(i), IPointList), c.BackColor, SymbolType.None)
+            LineItems(i) = myPane.AddCurve(Microsoft.VisualBasic.Right(c.Name, 3), PointLists(i), c.BackColor, SymbolType.None)
             LineItems(i).IsVisible = True
             LineItems(i).Label.IsVisible = False
             If i > 1 Then
@@ -212,10 +212,10 @@ Public Class Graph
             ' Data(0) is the time and Data(1) to Data(4) feed curves 0 to 3, so Data needs at
             ' least five elements. A reading that exactly equals one of these values means no
             ' signal, and it is skipped rather than plotted.
-            If Data((i + 1)) = 10000 Or Data((i + 1)) = -10000 Or Data((i + 1)) = 18032 Or Data((i + 1)) = -17968 Or Data((i + 1)) = 9995 Or Data((i + 1)) = 18023 Then
+            If Data(i + 1) = 10000 Or Data(i + 1) = -10000 Or Data(i + 1) = 18032 Or Data(i + 1) = -17968 Or Data(i + 1) = 9995 Or Data(i + 1) = 18023 Then
                 'If there's no signal, don't add the point
             Else
-                LineItems(i).AddPoint(Data(0), Data((i + 1)))
+                LineItems(i).AddPoint(Data(0), Data(i + 1))
             End If
 
         Next i

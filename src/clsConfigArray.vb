@@ -31,7 +31,7 @@ Public Class clsConfigArray
         Get
             Select Case datatype
                 Case 0
-                    Return CType(arrayToUnsigned32(configArray, index), Single)
+                    Return arrayToUnsigned32(configArray, index)
                 Case 1
 
             End Select
