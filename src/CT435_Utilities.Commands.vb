@@ -177,7 +177,7 @@ Partial Public Class CT435_Utilities
                 ' Scanning is allowed only while disconnected.
                 btnScanAddress.Enabled = False
                 ' Shows the status tab once connected.
-                btnStatus_Click(1, e)
+                btnStatus_Click(Me, e)
 
 
                 UpdateStatusTimer.Enabled = True

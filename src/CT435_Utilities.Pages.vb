@@ -6,7 +6,7 @@ Partial Public Class CT435_Utilities
 #Region "Set-Up"
 
         'Initial size necessary to display everything at 96 dpi
-        Me.Size = New Point(745, 390)
+        Me.Size = New Size(745, 390)
 
         'Set all sub-panels except General Settings to invisible
         pnlStatus.Visible = False
